@@ -272,6 +272,8 @@ Partial Class frmMain
         '
         resources.ApplyResources(Me.niMain, "niMain")
         Me.niMain.ContextMenuStrip = Me.cmsMain
+        ' Mono's NotifyIcon(IContainer) leaves the container empty: undisposed, the icon's finalizer hangs the exit.
+        Me.components.Add(Me.niMain)
         '
         'cmsMain
         '

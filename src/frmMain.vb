@@ -140,7 +140,7 @@ Public Class frmMain
                     btnAcceptPassword.Enabled = False           'AktzeptPw Button sperren
                     Clipboard.SetText(pasGenFunctions.strDecrypted)                         'Setzen des Clipboards
                     niMain.BalloonTipText = My.Resources.strDGVBallonTip                    'ToolTip anzeigen
-                    niMain.ShowBalloonTip(5)                                                'ToolTip anzeigen
+                    niMain.ShowBalloonTip(5000)                                             'ToolTip anzeigen
                     Call pasGenFunctions.delClipBoard()                                     'Clipboard entsprechend löschen
                 End If
             End If
@@ -158,8 +158,8 @@ Public Class frmMain
         If e.KeyCode = Keys.Delete OrElse e.KeyCode = Keys.Back Then 'Überprüfen, ob Entfernen- oder Löschen-Taste betätigt wurden
             Using frmMSG As New frmMSG
                 If frmMSG.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                    ' Removing the bound grid row removes it from the table, which is then saved.
-                    dgvPass.Rows.Remove(dgvPass.CurrentRow)          'Löschen des Datensatzes wenn "Löschen" Bestätigt wurde
+                    ' Removing the bound item through bsPass removes its row from the table, which is then saved.
+                    bsPass.Remove(dgvPass.CurrentRow.DataBoundItem)  'Löschen des Datensatzes wenn "Löschen" Bestätigt wurde
                     Me.Validate()                                   'Änderung der Datenquelle
                     pasGenFunctions.SaveDataSet(DsPass)
                 End If
@@ -283,7 +283,7 @@ Public Class frmMain
             ' Copied before CleanUp empties txtPass.
             Clipboard.SetText(txtPass.Text)                         'Setzen des Clipboards
             niMain.BalloonTipText = My.Resources.strAccPWBallonTip 'ToolTip anzeigen
-            niMain.ShowBalloonTip(10)                               'ToolTip anzeigen
+            niMain.ShowBalloonTip(10000)                           'ToolTip anzeigen
             Call CleanUp()
             pasGenFunctions.delClipBoard()
         End Using

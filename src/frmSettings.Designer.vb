@@ -57,7 +57,7 @@ Partial Class frmSettings
         Me.tbPanMain.BackColor = System.Drawing.Color.White
         resources.ApplyResources(Me.tbPanMain, "tbPanMain")
         Me.tbPanMain.Controls.Add(Me.flpUpdate, 0, 5)
-        Me.tbPanMain.Controls.Add(Me.flPanSave, 0, 5)
+        Me.tbPanMain.Controls.Add(Me.flPanSave, 1, 5)
         Me.tbPanMain.Controls.Add(Me.flpAutoHide, 1, 3)
         Me.tbPanMain.Controls.Add(Me.panDock, 1, 1)
         Me.tbPanMain.Controls.Add(Me.lblCaptionLang, 0, 0)
