@@ -16,6 +16,19 @@ Namespace My
                     e.Cancel = True
                 End If
             End Using
+            AddHandler Global.System.Windows.Forms.Application.Idle, AddressOf Application_Idle
+        End Sub
+
+        ''' <summary>
+        ''' Under Mono, frmMain disposed from the modal frmSettings (the language buttons) ends only
+        ''' the dialog's message loop; the main loop is ended here once it is idle, so that the
+        ''' settings are saved on exit.
+        ''' </summary>
+        Private Sub Application_Idle(sender As Object, e As EventArgs)
+            If ApplicationContext.MainForm IsNot Nothing AndAlso ApplicationContext.MainForm.IsDisposed Then
+                ApplicationContext.MainForm = Nothing
+                ApplicationContext.ExitThread()
+            End If
         End Sub
     End Class
 End Namespace

@@ -20,6 +20,14 @@ Namespace My
             End If
         End Sub
 
+        ' Mono writes a setting that still holds its default as an empty value; assigning each
+        ' value before the save makes it write the value itself.
+        Private Sub MySettings_SettingsSaving(sender As Object, e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each value As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
+                value.PropertyValue = value.PropertyValue
+            Next
+        End Sub
+
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
                 If Not addedHandler Then
