@@ -1,0 +1,53 @@
+Public Class SettingsTests
+
+    <Fact>
+    Sub SaveKeepsTheSettingsAndDefaultPutsTheDefaultsBack()
+        Dim main As frmMain = Started()
+        Dim settings As frmSettings = App.MyProject.Forms.frmSettings
+        settings.Show()
+        settings.numPWLength.Value = 20
+        settings.txtOwnChars.Text = "#"
+        settings.chkAutoHide.Checked = False
+        Assert.False(settings.numAutoHideInt.Enabled)
+        settings.btnSave.PerformClick()
+        App.Settings.Reload()
+        Assert.Equal(20, App.Settings.defPWLength)
+        Assert.Equal("#", App.Settings.defSpecChar)
+        Assert.False(App.Settings.frmAutoHide)
+
+        settings = App.MyProject.Forms.frmSettings
+        settings.Show()
+        settings.btnDefault.PerformClick()
+        Assert.Equal(8, settings.numPWLength.Value)
+        Assert.Equal("!@?_-[]#(){}=§$%&/", settings.txtOwnChars.Text)
+        Assert.True(settings.chkAutoHide.Checked)
+        settings.btnSave.PerformClick()
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Sub UpdateReportsTheNewerVersionOfTheList()
+        Dim list As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(list, "[{""LiteralVersion"":""0.9.0.0""},{""LiteralVersion"":""9.1.0.0""}]")
+        Environment.SetEnvironmentVariable("NUPDATE_UPDATE_URL", New Uri(list).AbsoluteUri)
+        Dim main As frmMain = Started()
+        Dim settings As frmSettings = App.MyProject.Forms.frmSettings
+        settings.Show()
+        Assert.Contains("9.1.0.0", Answer(Sub() settings.btnUpdate.PerformClick(), AddressOf OK, 10000))
+        settings.Close()
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Sub AboutShowsTheProgramsDetails()
+        Dim main As frmMain = Started()
+        Dim about As frmAbout = App.MyProject.Forms.frmAbout
+        about.Show()
+        Assert.Equal("pasGen", about.lblProductName.Text)
+        Assert.Equal("1.0.0.0", about.lblProductVersion.Text)
+        Assert.Contains("pasGen", about.lblCopyRight.Text)
+        Assert.Equal(App.Resources.strProductDescription, about.lblDescription.Text)
+        about.Close()
+        main.Dispose()
+    End Sub
+End Class
