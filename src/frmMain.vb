@@ -25,7 +25,7 @@ Public Class frmMain
         GenerateToolTips()                                          'Tooltips erzeugen
         nudPWLength.Value = My.Settings.defPWLength                 'Standard Passwort Länge (aus Tabelle settings) einlesen
         niMain.Visible = True                                       'Systemtray Symbol anzeigen
-        AddHandler Application.Idle, AddressOf Application_Idle     'Handler (Timer Reset) hinzufügen
+        Application.AddMessageFilter(New InputFilter(AddressOf Application_Idle)) 'Handler (Timer Reset) hinzufügen
         If My.Settings.frmAutoHide = True Then                      'Hauptfenster automatisch ausblenden; wenn in Einstellung aktiviert
             ' Minutes to milliseconds, e.g. 5 gives 300000. A setting of 0 gives Interval 0, which
             ' Timer rejects.
@@ -35,7 +35,7 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Runs each time the message queue empties, so any input restarts the countdown. With
+    ''' Runs on each keyboard and mouse message, so any input restarts the countdown. With
     ''' auto-hide off the timer is left stopped.
     ''' </summary>
     Private Sub Application_Idle(ByVal sender As Object,
