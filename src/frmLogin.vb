@@ -10,12 +10,9 @@ Public Class frmLogin
     Private Sub btnLogin_Click(sender As Object, e As EventArgs) Handles btnLogin.Click
         If txtPassword.Text.Length = 0 Then
             MessageBox.Show(My.Resources.msgSetPassword, My.Resources.msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-        ElseIf My.Settings.firstStart Then
+        ElseIf My.Settings.firstStart OrElse pasGenFunctions.MD5StringHash(txtPassword.Text) = My.Settings.masterHash Then
             My.Settings.masterHash = pasGenFunctions.MD5StringHash(txtPassword.Text)
             My.Settings.firstStart = False
-            frmMain.globMaster = txtPassword.Text
-            Me.DialogResult = DialogResult.OK
-        ElseIf pasGenFunctions.MD5StringHash(txtPassword.Text) = My.Settings.masterHash Then
             frmMain.globMaster = txtPassword.Text
             Me.DialogResult = DialogResult.OK
         Else
