@@ -12,13 +12,20 @@ Public NotInheritable Class frmAbout
     ''' opens in the default browser.
     ''' </summary>
     Private Sub LinkLables_Click(sender As Object, e As EventArgs) Handles lblIcon8.LinkClicked, lblUpdater.LinkClicked, lblVBParadies.LinkClicked
+        Dim address As String = Nothing
         Select Case True
             Case (sender Is Me.lblIcon8)
-                Process.Start("http://icons8.com")
+                address = "http://icons8.com"
             Case (sender Is Me.lblUpdater)
-                Process.Start("https://www.nupdate.net/")
+                address = "https://www.nupdate.net/"
             Case (sender Is Me.lblVBParadies)
-                Process.Start("https://www.vb-paradise.de/")
+                address = "https://www.vb-paradise.de/"
         End Select
+        Try
+            Process.Start(address)
+        Catch ex As ComponentModel.Win32Exception
+            ' Mono 6.6 and later no longer opens a web address itself: the desktop's xdg-open does.
+            Process.Start("xdg-open", address)
+        End Try
     End Sub
 End Class

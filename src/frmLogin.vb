@@ -13,6 +13,7 @@ Public Class frmLogin
         ElseIf My.Settings.firstStart OrElse pasGenFunctions.MD5StringHash(txtPassword.Text) = My.Settings.masterHash Then
             My.Settings.masterHash = pasGenFunctions.MD5StringHash(txtPassword.Text)
             My.Settings.firstStart = False
+            My.Settings.Save()
             frmMain.globMaster = txtPassword.Text
             Me.DialogResult = DialogResult.OK
         Else

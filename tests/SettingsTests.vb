@@ -39,7 +39,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Sub AboutShowsTheProgramsDetails()
+    Sub AboutShowsTheProgramsDetailsAndOpensItsLinks()
         Dim main As frmMain = Started()
         Dim about As frmAbout = App.MyProject.Forms.frmAbout
         about.Show()
@@ -47,6 +47,22 @@ Public Class SettingsTests
         Assert.Equal("1.0.0.0", about.lblProductVersion.Text)
         Assert.Contains("pasGen", about.lblCopyRight.Text)
         Assert.Equal(App.Resources.strProductDescription, about.lblDescription.Text)
+
+        ' An xdg-open of this test's own, first on PATH, writes down each address that it is handed.
+        Dim folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+        Dim opened As String = IO.Path.Combine(folder, "opened")
+        IO.File.WriteAllText(IO.Path.Combine(folder, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> " & opened & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(folder, "xdg-open")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", folder & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim links As LinkLabel() = {about.lblIcon8, about.lblUpdater, about.lblVBParadies}
+        For i As Integer = 0 To links.Length - 1
+            Raise(links(i), "OnLinkClicked", New LinkLabelLinkClickedEventArgs(links(i).Links(0)))
+            Dim waited As Stopwatch = Stopwatch.StartNew()
+            While (Not IO.File.Exists(opened) OrElse IO.File.ReadAllLines(opened).Length <= i) AndAlso waited.ElapsedMilliseconds < 5000
+                Threading.Thread.Sleep(10)
+            End While
+        Next
+        Assert.Equal({"http://icons8.com", "https://www.nupdate.net/", "https://www.vb-paradise.de/"}, IO.File.ReadAllLines(opened))
         about.Close()
         main.Dispose()
     End Sub

@@ -31,6 +31,7 @@ Public Class StartTests
         Login("first", result)
         Assert.Equal(DialogResult.OK, result)
         Assert.Equal("first", App.MyProject.Forms.frmMain.globMaster)
+        App.Settings.Reload() ' as the next start reads them, whatever way this one ends
         Assert.Equal(functions.MD5StringHash("first"), App.Settings.masterHash)
 
         functions.SaveDataSet(New dsPass)
