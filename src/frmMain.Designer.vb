@@ -170,7 +170,7 @@ Partial Class frmMain
         resources.ApplyResources(Me.nudPWLength, "nudPWLength")
         Me.nudPWLength.BackColor = System.Drawing.Color.White
         Me.nudPWLength.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.nudPWLength.Maximum = New Decimal(New Integer() {65, 0, 0, 0})
+        Me.nudPWLength.Maximum = New Decimal(New Integer() {80, 0, 0, 0})
         Me.nudPWLength.Minimum = New Decimal(New Integer() {2, 0, 0, 0})
         Me.nudPWLength.Name = "nudPWLength"
         Me.nudPWLength.Value = New Decimal(New Integer() {10, 0, 0, 0})
@@ -200,6 +200,7 @@ Partial Class frmMain
         'btnAcceptPassword
         '
         resources.ApplyResources(Me.btnAcceptPassword, "btnAcceptPassword")
+        Me.btnAcceptPassword.Enabled = False
         Me.btnAcceptPassword.Name = "btnAcceptPassword"
         Me.btnAcceptPassword.UseVisualStyleBackColor = True
         '

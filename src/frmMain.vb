@@ -154,8 +154,9 @@ Public Class frmMain
     End Sub
 
     Private Sub dgvPass_KeyDown(sender As Object, e As KeyEventArgs) Handles dgvPass.KeyDown
-        ' Back deletes as well as Delete. Only CurrentRow is removed, and only after confirmation.
-        If e.KeyCode = Keys.Delete OrElse e.KeyCode = Keys.Back Then 'Überprüfen, ob Entfernen- oder Löschen-Taste betätigt wurden
+        ' Back deletes as well as Delete. Only CurrentRow is removed, and only after confirmation;
+        ' with no current row (an empty history) nothing is asked.
+        If (e.KeyCode = Keys.Delete OrElse e.KeyCode = Keys.Back) AndAlso dgvPass.CurrentRow IsNot Nothing Then 'Überprüfen, ob Entfernen- oder Löschen-Taste betätigt wurden
             Using frmMSG As New frmMSG
                 If frmMSG.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                     ' Removing the bound item through bsPass removes its row from the table, which is then saved.
@@ -317,13 +318,13 @@ Public Class frmMain
         If txtOwnChars.Text.Length > 0 Then                         'Info aus txtOwnChars übertragen, wenn etwas manuell eingefügt wurde
             strUseableCharacters = txtOwnChars.Text
         End If
-        ' nudPWLength is limited to 2..65 by the designer.
+        ' nudPWLength is limited to 2..80 by the designer.
         txtPass.Text = pasGenFunctions.CreatePassword(CType(nudPWLength.Value, Integer), strUseableCharacters)
         btnAcceptPassword.Enabled = True
     End Sub
 
     Private Sub ProposeWPA()
-        ' Clamps to the WPA range 8..63. The control allows up to 65, so 64 or 65 become 63 and 2
+        ' Clamps to the WPA range 8..63. The control allows up to 80, so 64 to 80 become 63 and 2
         ' becomes 8.
         If nudPWLength.Value < 8 Then                               'WPA spezifische Passwort Erzeugung. Bei mind. 8 bis max. 63 Zeichen Length (WPA Vorgabe). Standard im DB Master
             nudPWLength.Value = 8

@@ -94,6 +94,8 @@ Public Class GeneratorTests
         Assert.NotEqual("pässword", encrypted)
         Assert.Equal("pässword", functions.pwDecryption(256, encrypted, "master"))
         Assert.Equal("Not to decrypt! - wrong Password?", functions.pwDecryption(256, encrypted, "other"))
+        ' An entry stored before each had its own salt still decrypts.
+        Assert.Equal("Same#123", functions.pwDecryption(256, "V2UXmc6EUUHUGRkZTpuJmA==", "m1"))
     End Sub
 
     <Fact>

@@ -21,6 +21,7 @@ Public Class HistoryTests
     <Fact>
     Sub AcceptStoresTheEncryptedPasswordAndCopiesIt()
         Dim main As frmMain = Started("m1")
+        Assert.False(main.btnAcceptPassword.Enabled) ' nothing to accept yet
         Accept(main, "Secret#1", "bank")
         Dim row As dsPass.StoredPasswordRow = Stored().StoredPassword.Rows.Cast(Of dsPass.StoredPasswordRow).Single()
         Assert.Equal("bank", row("Info"))
@@ -28,6 +29,9 @@ Public Class HistoryTests
         Assert.Equal(1, main.DsPass.StoredPassword.Rows.Count)
         Assert.Equal("Secret#1", Clipboard.GetText())
         Assert.Equal("", main.txtPass.Text)
+        Accept(main, "Secret#1", "shop")
+        Dim passwords As String() = Stored().StoredPassword.Rows.Cast(Of dsPass.StoredPasswordRow).Select(Function(r) r.Password).ToArray()
+        Assert.NotEqual(passwords(0), passwords(1)) ' each entry has its own salt
         main.Dispose()
     End Sub
 

@@ -5,15 +5,18 @@ Public Class SettingsTests
         Dim main As frmMain = Started()
         Dim settings As frmSettings = App.MyProject.Forms.frmSettings
         settings.Show()
-        settings.numPWLength.Value = 20
+        settings.numPWLength.Value = 70
         settings.txtOwnChars.Text = "#"
         settings.chkAutoHide.Checked = False
         Assert.False(settings.numAutoHideInt.Enabled)
         settings.btnSave.PerformClick()
         App.Settings.Reload()
-        Assert.Equal(20, App.Settings.defPWLength)
+        Assert.Equal(70, App.Settings.defPWLength)
         Assert.Equal("#", App.Settings.defSpecChar)
         Assert.False(App.Settings.frmAutoHide)
+        main.Dispose()
+        main = Started() ' the next start takes the saved length
+        Assert.Equal(70, main.nudPWLength.Value)
 
         settings = App.MyProject.Forms.frmSettings
         settings.Show()

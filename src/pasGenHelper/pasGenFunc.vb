@@ -115,8 +115,8 @@ Public Class pasGenFunc
         Return strReturn
     End Function
     Public Function pwEncryption(cryptKey As Integer, enCrypted As String, cryptPW As String) As String
-        Dim salt = System.Text.Encoding.UTF8.GetBytes("eR2IYQ/BvOoV4Vc9hLfcb4xgO4SDCQJpBciZPcwOx3d+sW9w6oLNNTiQqrB+Uo/g3E5muWHO0CA/vvQiGil4tg==")
-        Dim rfc As New Rfc2898DeriveBytes(cryptPW, salt)
+        ' A new random salt for each entry, and so a new key and IV; it is stored as "salt:ciphertext".
+        Dim rfc As New Rfc2898DeriveBytes(cryptPW, 16)
         Dim myAES As New AesManaged
         myAES.KeySize = cryptKey
         myAES.BlockSize = 128
@@ -129,13 +129,15 @@ Public Class pasGenFunc
         cryptoStream.Write(bytes, 0, bytes.Length)
         cryptoStream.FlushFinalBlock()
         cryptoStream.Close()
-        m_strEncrypted = System.Convert.ToBase64String(memoryStream.ToArray())
+        m_strEncrypted = System.Convert.ToBase64String(rfc.Salt) & ":" & System.Convert.ToBase64String(memoryStream.ToArray())
         memoryStream.Close()
         myAES.Clear()
         Return m_strEncrypted
     End Function
     Public Function pwDecryption(cryptKey As Integer, deCrypted As String, cryptPW As String) As String
-        Dim salt = System.Text.Encoding.UTF8.GetBytes("eR2IYQ/BvOoV4Vc9hLfcb4xgO4SDCQJpBciZPcwOx3d+sW9w6oLNNTiQqrB+Uo/g3E5muWHO0CA/vvQiGil4tg==")
+        ' Entries stored without their own salt (no "salt:" in front) were encrypted with this fixed one.
+        Dim parts = deCrypted.Split(":"c)
+        Dim salt = If(parts.Length = 2, Convert.FromBase64String(parts(0)), System.Text.Encoding.UTF8.GetBytes("eR2IYQ/BvOoV4Vc9hLfcb4xgO4SDCQJpBciZPcwOx3d+sW9w6oLNNTiQqrB+Uo/g3E5muWHO0CA/vvQiGil4tg=="))
         Dim rfc As New Rfc2898DeriveBytes(cryptPW, salt)
         Dim myAES As New AesManaged
         myAES.KeySize = cryptKey
@@ -146,7 +148,7 @@ Public Class pasGenFunc
         Dim memoryStream As New IO.MemoryStream
         Dim cryptoStream = New CryptoStream(memoryStream, myAES.CreateDecryptor(), CryptoStreamMode.Write)
         Try
-            Dim bytes = Convert.FromBase64String(deCrypted)
+            Dim bytes = Convert.FromBase64String(parts.Last())
             cryptoStream.Write(bytes, 0, bytes.Length)
             cryptoStream.FlushFinalBlock()
             cryptoStream.Close()
