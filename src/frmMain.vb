@@ -92,8 +92,8 @@ Public Class frmMain
         ' control would fail the cast before TypeOf is tested.
         For Each ctl As CheckBox In panMiddle.Controls          'Wird im Eigene Zeichen Feld ein Zeichen mit dem Fokus angeklickt, werden alle Optionen ausgeschlossen und Benutzer Eingabe vorrangig behandelt
             If TypeOf ctl Is CheckBox Then                      'Iteration durch alle Check-Boxen und deaktivieren dieser
-                DirectCast(ctl, CheckBox).Checked = False
-                DirectCast(ctl, CheckBox).Enabled = False
+                ctl.Checked = False
+                ctl.Enabled = False
             End If
         Next
         ' Emptying txtPass fires its TextChanged, which disables accepting and resets the strength
@@ -255,8 +255,8 @@ Public Class frmMain
         For Each ctl As CheckBox In panMiddle.Controls
             If TypeOf ctl Is CheckBox Then                          'Starten einer Prüfung aller Controls [Standard Checkbox Elemente]
                 'ckCheckstate Overrite
-                DirectCast(ctl, CheckBox).Checked = True
-                DirectCast(ctl, CheckBox).Enabled = True
+                ctl.Checked = True
+                ctl.Enabled = True
             End If
         Next
         txtPass.Text = ""                                           'Leeren der TextFelder
@@ -294,7 +294,7 @@ Public Class frmMain
         Dim strUseableCharacters As String = ""                     'Quell- und Auswertevariable festlegen
         For Each ctl As CheckBox In panMiddle.Controls
             If TypeOf ctl Is CheckBox Then                          'Starten einer Prüfung aller Controls [Standard Checkbox Elemente]
-                If DirectCast(ctl, CheckBox).Checked Then           'Wenn Checkbox Checked ist
+                If ctl.Checked Then                                 'Wenn Checkbox Checked ist
                     ' Matched by control Name, which must equal the designer names. The lower-case
                     ' set has 25 letters without l, the upper-case set 25 without I.
                     If ctl.Name = "chkLowerCase" Then               'Abfrage welche CheckBox = iterative Aufzählung. Mögliche Verwendbare Zeichen auslesen und der Variable anhängen
