@@ -51,14 +51,12 @@ Public Class frmMain
     Private Sub txtPass_TextChanged(sender As Object, e As EventArgs) Handles txtPass.TextChanged
         If txtPass.Text.Length > 0 Then                         'Kontrolle, ob etwas im Passwordfeld zu sehen ist
             btnAcceptPassword.Enabled = True
-            Dim strPwToCheck As String                          'Passwortfeldwert übertragen
-            strPwToCheck = txtPass.Text
-            Dim pwLength As Integer                             'Ermitteln der Passwort Größenklasse (niedrig, mittel, komplex)
-            pwLength = pasGenFunctions.CheckPasswordStrength(CType(nudPWLength.Value, Integer), strPwToCheck)
+            Dim pwStrength As Integer                           'Ermitteln der Passwort Größenklasse (niedrig, mittel, komplex)
+            pwStrength = pasGenFunctions.CheckPasswordStrength(CType(nudPWLength.Value, Integer), txtPass.Text)
             ' Score 1-2 is low, 3-4 medium, 5 or more strong.
-            If pwLength <= 2 Then                               'Anzeige der Pictures entsprechend ermitteltem Rückgabewert
+            If pwStrength <= 2 Then                             'Anzeige der Pictures entsprechend ermitteltem Rückgabewert
                 pbPwStrength.Image = My.Resources.lowPW
-            ElseIf pwLength <= 4 Then
+            ElseIf pwStrength <= 4 Then
                 pbPwStrength.Image = My.Resources.mediumPW
             Else
                 pbPwStrength.Image = My.Resources.strongPW

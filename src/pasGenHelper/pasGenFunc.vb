@@ -49,9 +49,8 @@ Public Class pasGenFunc
         Return pwStrength
     End Function
     Public Function CreatePassword(pwLength As Integer, Optional AllChar As String = "ABCDEFGHJKLMNOPQRSTUVWXYZabcdefghijkmnopqrstuvwxyz0123456789!@$?_-[](){}=§$%#&/") As String
-        Dim Temp = AllChar
         Dim r As New RNGCryptoServiceProvider
-        Return New String(Enumerable.Repeat(Temp, pwLength).Select(Function(s) s(NextIndex(r, s.Length))).ToArray())
+        Return New String(Enumerable.Repeat(AllChar, pwLength).Select(Function(s) s(NextIndex(r, s.Length))).ToArray())
     End Function
     Private Shared Function NextIndex(rng As RandomNumberGenerator, maxValue As Integer) As Integer
         If maxValue <= 1 Then Return 0
