@@ -113,18 +113,18 @@ Public Class pasGenFunc
         Next i
         Return strReturn
     End Function
-    Public Function pwEncryption(cryptKey As Integer, enCrypted As String, cryptPW As String) As String
+    Public Function pwEncryption(keySize As Integer, plainText As String, cryptPW As String) As String
         ' A new random salt for each entry, and so a new key and IV; it is stored as "salt:ciphertext".
         Dim rfc As New Rfc2898DeriveBytes(cryptPW, 16)
         Dim myAES As New AesManaged
-        myAES.KeySize = cryptKey
+        myAES.KeySize = keySize
         myAES.BlockSize = 128
         myAES.Key = rfc.GetBytes(myAES.KeySize \ 8)
         myAES.IV = rfc.GetBytes(myAES.BlockSize \ 8)
 
         Dim memoryStream As New IO.MemoryStream()
         Dim cryptoStream = New CryptoStream(memoryStream, myAES.CreateEncryptor(), CryptoStreamMode.Write)
-        Dim bytes = System.Text.Encoding.UTF8.GetBytes(enCrypted)
+        Dim bytes = System.Text.Encoding.UTF8.GetBytes(plainText)
         cryptoStream.Write(bytes, 0, bytes.Length)
         cryptoStream.FlushFinalBlock()
         cryptoStream.Close()
@@ -133,13 +133,13 @@ Public Class pasGenFunc
         myAES.Clear()
         Return m_strEncrypted
     End Function
-    Public Function pwDecryption(cryptKey As Integer, deCrypted As String, cryptPW As String) As String
+    Public Function pwDecryption(keySize As Integer, cipherText As String, cryptPW As String) As String
         ' Entries stored without their own salt (no "salt:" in front) were encrypted with this fixed one.
-        Dim parts = deCrypted.Split(":"c)
+        Dim parts = cipherText.Split(":"c)
         Dim salt = If(parts.Length = 2, Convert.FromBase64String(parts(0)), System.Text.Encoding.UTF8.GetBytes("eR2IYQ/BvOoV4Vc9hLfcb4xgO4SDCQJpBciZPcwOx3d+sW9w6oLNNTiQqrB+Uo/g3E5muWHO0CA/vvQiGil4tg=="))
         Dim rfc As New Rfc2898DeriveBytes(cryptPW, salt)
         Dim myAES As New AesManaged
-        myAES.KeySize = cryptKey
+        myAES.KeySize = keySize
         myAES.BlockSize = 128
         myAES.Key = rfc.GetBytes(myAES.KeySize \ 8)
         myAES.IV = rfc.GetBytes(myAES.BlockSize \ 8)
