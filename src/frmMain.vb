@@ -175,7 +175,7 @@ Public Class frmMain
             Me.Size = New Size(384, 491)                                            'Größe des Fenster setzen beim aufklappen des Pw-Chro.
             ckPwChronicle.Text = My.Resources.strHideChronicle
         Else
-            Me.Size = New Size(384, 169)                                            'Größe des Fenster setzen beim einklappen des Pw-Chro.
+            Me.Size = normSize                                                      'Größe des Fenster setzen beim einklappen des Pw-Chro.
             ckPwChronicle.Text = My.Resources.strShowChronicle
         End If                                                                      'If Abfrage
     End Sub
